@@ -15,7 +15,7 @@ Public Class Form1
 
         Dim LocationCMD As SqlCommand
 
-        Dim LocationConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim LocationConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
@@ -60,7 +60,7 @@ Public Class Form1
         ElseIf LocationComboBox.Text = "" Then
             MsgBox("Location is Required", MsgBoxStyle.Information)
         Else
-            Using SqlConnection As New SqlConnection("Data Source=10.212.21.43; User Id=sa")
+            Using SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & "; User Id=sa")
                 SqlConnection.Open()
                 ' The store time comes from the database server's clock, not the workstation's.
                 ' This connection names no catalog because the query reads no table. The format
@@ -83,8 +83,8 @@ Public Class Form1
             ' from these controls, and StoreDelivery inserts DateLabel and the three fields.
             DateLabel.Text = ""
             DeliveryTextBox.Text = ""
-            PlantComboBox.Text = ""
-            LocationComboBox.Text = ""
+            PlantComboBox.SelectedIndex = -1
+            LocationComboBox.SelectedIndex = -1
             DeliveryTextBox.Focus()
 
             DeliveriesOnRack()
@@ -100,7 +100,7 @@ Public Class Form1
     ''' inserted as that text.
     ''' </summary>
     Sub StoreDelivery()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -133,7 +133,7 @@ Public Class Form1
     ''' Errors are shown and swallowed, so the caller carries on.
     ''' </summary>
     Sub DisableLocation()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -155,7 +155,7 @@ Public Class Form1
     ''' This frees the location in PickLocationTextBox, which the pick search fills.
     ''' </summary>
     Sub EnableLocation()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -187,7 +187,7 @@ Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         Dim FindPickCMD As SqlCommand
 
-        Dim FindPickConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim FindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
@@ -260,7 +260,7 @@ Public Class Form1
     Sub DeliveriesOnRack()
 
 
-        Dim FindConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim FindConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         FindConnection.Open()
 
 
@@ -282,7 +282,7 @@ Public Class Form1
     End Sub
 
     Private Sub PickButton_Click(sender As Object, e As EventArgs) Handles PickButton.Click
-        Using SqlConnection As New SqlConnection("Data Source=10.212.21.43; User Id=sa")
+        Using SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & "; User Id=sa")
             SqlConnection.Open()
             Dim cmd As New SqlCommand("SELECT GETDATE()", SqlConnection)
             Dim t As DateTime = CType(cmd.ExecuteScalar(), DateTime)
@@ -308,7 +308,7 @@ Public Class Form1
     End Sub
 
     Sub PickDelivery()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -367,7 +367,7 @@ Public Class Form1
 
     Sub PickedUpDeliveries()
 
-        Dim FindConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim FindConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         FindConnection.Open()
 
 
@@ -386,7 +386,7 @@ Public Class Form1
 
     Sub AllDeliveries()
 
-        Dim FindConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim FindConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         FindConnection.Open()
 
 
@@ -422,7 +422,7 @@ Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         Dim FindPickCMD As SqlCommand
 
-        Dim FindPickConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim FindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
@@ -508,7 +508,7 @@ Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         Dim UpdateFindPickCMD As SqlCommand
 
-        Dim UpdateFindPickConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim UpdateFindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim UpdateSqlString As String = String.Empty
 
@@ -617,7 +617,7 @@ Public Class Form1
 
         Dim LocationCMD As SqlCommand
 
-        Dim LocationConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim LocationConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
@@ -861,7 +861,7 @@ Public Class Form1
     ''' This takes the location chosen in UpdateNewLocationComboBox.
     ''' </summary>
     Sub DisableNewLocation()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -883,7 +883,7 @@ Public Class Form1
     ''' This frees the location in UpdateLocationTextBox, which the update search fills.
     ''' </summary>
     Sub EnableOldLocation()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty
@@ -902,7 +902,7 @@ Public Class Form1
     End Sub
 
     Sub UpdateLocation()
-        Dim SqlConnection As New SqlConnection("Data Source=10.212.21.43;Initial Catalog=PKXDRacks;User Id=sa")
+        Dim SqlConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
         Dim cmd As SqlCommand
 
         Dim SqlString As String = String.Empty

@@ -13,8 +13,13 @@ fi
 
 if [ -z "$DISPLAY" ]; then
     export DISPLAY=:99
-    [ -e /tmp/.X99-lock ] || (Xvfb :99 -screen 0 1400x900x24 >/dev/null 2>&1 &)
-    until [ -e /tmp/.X11-unix/X99 ]; do sleep 0.2; done
+    until [ -e /tmp/.X11-unix/X99 ] && pgrep -x Xvfb >/dev/null; do
+        if ! pgrep -x Xvfb >/dev/null; then
+            rm -f /tmp/.X99-lock /tmp/.X11-unix/X99
+            (Xvfb :99 -screen 0 1400x900x24 >/dev/null 2>&1 &)
+        fi
+        sleep 0.5
+    done
 fi
 
 # The label printer: a PDF printer, as the default, whose pages land in ~/PDF.

@@ -141,8 +141,7 @@ Friend Class TdsSession
         Dim statement As String = Nothing
         Dim values As New Dictionary(Of String, Object)
         Try
-            If request.UShort() = &HFFFF Then request.UShort() Else request.Skip(request.Bytes(2)(0) * 2)
-            request.UShort()
+            request.Skip(6) ' 0xFFFF, procedure 10 (sp_executesql), options
             Dim index = 0
             While Not request.AtEnd
                 Dim name = request.BVarChar()

@@ -65,8 +65,8 @@ Friend Class TdsSession
                         Select Case type
                             Case PreLogin : Send(PreLoginReply())
                             Case Login7 : Send(LoginReply())
-                            Case SqlBatch : Send(Execute(New TdsReader(message, True).Rest(), Nothing, False))
-                            Case Rpc : Send(ExecuteRpc(New TdsReader(message, True)))
+                            Case SqlBatch : Send(Execute(New TdsReader(message).Rest(), Nothing, False))
+                            Case Rpc : Send(ExecuteRpc(New TdsReader(message)))
                         End Select
                     Loop
                 End Using
@@ -237,15 +237,15 @@ Friend Class TdsSession
 End Class
 
 ''' <summary>
-''' Reads a request's payload, past its ALL_HEADERS where it has them.
+''' Reads a request's payload, past its ALL_HEADERS.
 ''' </summary>
 Friend Class TdsReader
     Private ReadOnly data As Byte()
     Private position As Integer
 
-    Public Sub New(data As Byte(), hasHeaders As Boolean)
+    Public Sub New(data As Byte())
         Me.data = data
-        If hasHeaders Then position = BitConverter.ToInt32(data, 0)
+        position = BitConverter.ToInt32(data, 0)
     End Sub
 
     Public ReadOnly Property AtEnd As Boolean

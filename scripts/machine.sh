@@ -35,6 +35,10 @@ export MONO_IOMAP=all
 
 # Starts the SQL Server stand-in on a database file ($1) and waits until it listens on 1433.
 start_sql_server() {
+    if (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
+        echo "port 1433 is taken (is another SQL Server stand-in still running?)" >&2
+        exit 1
+    fi
     dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServerStandIn.dll "$1" src/PKXDRacks.sql &
     sql_server=$!
     trap 'kill $sql_server 2>/dev/null' EXIT

@@ -5,16 +5,10 @@
 Imports System.IO
 
 Public Class Application
-    Private _visible As Boolean
-
     Public ReadOnly Property Workbooks As New Workbooks
 
-    Public Property Visible As Boolean
-        Get
-            Return _visible
-        End Get
+    Public WriteOnly Property Visible As Boolean
         Set(value As Boolean)
-            _visible = value
             If value Then
                 For Each book In Workbooks.Added
                     For Each sheet In book.Sheets.Added

@@ -189,8 +189,8 @@ Friend Class TdsSession
     End Function
 
     ''' <summary>
-    ''' Columns go out as NVARCHAR, but for those with no declared type whose text is a date and time
-    ''' as SQLite keeps it (GETDATE()): they go out as DATETIME.
+    ''' Columns go out as NVARCHAR, but for those whose every value is a date and time in the form
+    ''' SQLite keeps it (what GETDATE() gives): they go out as DATETIME.
     ''' </summary>
     Private Shared Sub WriteResult(reply As TdsWriter, reader As SqliteDataReader, doneToken As Byte)
         Dim rows As New List(Of Object())

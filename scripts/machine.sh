@@ -25,7 +25,7 @@ fi
 # The label printer: a PDF printer, as the default, whose pages land in ~/PDF.
 pgrep -x cupsd >/dev/null || cupsd
 until lpstat -r >/dev/null 2>&1; do sleep 0.2; done
-if ! lpstat -d 2>/dev/null | grep -q "system default destination"; then
+if ! lpstat -d 2>/dev/null | grep -q "^system default destination"; then
     lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
     lpadmin -d PDF
 fi

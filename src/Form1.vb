@@ -210,6 +210,13 @@ Public Class Form1
 
         reader = cmd.ExecuteReader
 
+        ' Each search starts from a blank pick panel with PickButton disabled, so a delivery that is
+        ' not found leaves no earlier delivery on screen or ready to pick.
+        PickDeliveryTextBox.Text = ""
+        PickPlantTextBox.Text = ""
+        PickLocationTextBox.Text = ""
+        PickDateLabel.Text = ""
+        PickButton.Enabled = False
         While reader.Read()
             ' PickDate is DBNull for a delivery still on a rack, and assigning DBNull to Text
             ' throws. The empty catch then leaves PickDateLabel blank, while the three fields
@@ -230,9 +237,7 @@ Public Class Form1
         FindPickConnection.Close()
         Cursor.Current = Cursors.Default
 
-        ' The not-found test reads whatever PickDeliveryTextBox holds. It only works when the Pick
-        ' fields start blank. The branches below, PickButton_Click and CancelButton_Click all
-        ' leave them blank.
+        ' The not-found test reads PickDeliveryTextBox, which the search blanked before reading.
         If PickDeliveryTextBox.Text = "" Then
             MsgBox("Delivery Not Found", MsgBoxStyle.Exclamation)
             PickDeliveryTextBox.Text = ""
@@ -279,6 +284,7 @@ Public Class Form1
             MessageBox.Show("No Records Found")
 
         End Try
+        FindConnection.Close()
     End Sub
 
     Private Sub PickButton_Click(sender As Object, e As EventArgs) Handles PickButton.Click
@@ -382,6 +388,7 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("No Records Found")
         End Try
+        FindConnection.Close()
     End Sub
 
     Sub AllDeliveries()
@@ -404,6 +411,7 @@ Public Class Form1
             MessageBox.Show("No Records Found")
 
         End Try
+        FindConnection.Close()
     End Sub
 
     Private Sub UpdateDeliveriesRackButton_Click(sender As Object, e As EventArgs) Handles UpdateDeliveriesRackButton.Click
@@ -446,6 +454,11 @@ Public Class Form1
 
         reader = cmd.ExecuteReader
 
+        ' As in the pick search, the reprint fields are blanked and Print disabled first.
+        ReprintDeliveryTextBox.Text = ""
+        ReprintPlantTextBox.Text = ""
+        ReprintLocationTextBox.Text = ""
+        ReprintButton.Enabled = False
         While reader.Read()
             Try
                 ReprintDeliveryTextBox.Text = reader("Delivery")
@@ -475,7 +488,7 @@ Public Class Form1
 
     Private Sub ReprintButton_Click(sender As Object, e As EventArgs) Handles ReprintButton.Click
 
-        ' Print errors are swallowed. The fields are cleared only when Print returns without an
+        ' A print error is shown. The fields are cleared only when Print returns without an
         ' exception.
         Try
             PrintDocument2.Print()
@@ -485,7 +498,7 @@ Public Class Form1
             ReprintLocationTextBox.Text = ""
             ReprintFindDeliveryTextBox.Text = ""
         Catch ex As Exception
-
+            MsgBox("Error: " & ex.Message)
         End Try
     End Sub
 
@@ -531,6 +544,14 @@ Public Class Form1
 
         reader = UpdCmd.ExecuteReader
 
+        ' As in the pick search, the update fields are blanked and the new-location list and
+        ' UpdateButton disabled first.
+        UpdateDeliveryTextBox.Text = ""
+        UpdatePlantTextBox.Text = ""
+        UpdateLocationTextBox.Text = ""
+        UpdatePickDateTextBox.Text = ""
+        UpdateButton.Enabled = False
+        UpdateNewLocationComboBox.Enabled = False
         While reader.Read()
             ' Same DBNull rule as the pick search. UpdatePickDateTextBox stays blank only for a
             ' delivery that has not been picked.
@@ -650,7 +671,12 @@ Public Class Form1
     Private Sub UpdateButton_Click(sender As Object, e As EventArgs) Handles UpdateButton.Click
         ' The old location is freed, the new one taken, then the record is moved. All three steps
         ' read the Update fields, so those fields are cleared afterwards. Each step catches its
-        ' own errors, so a failure in one does not stop the next.
+        ' own errors, so a failure in one does not stop the next. Without a new location nothing
+        ' is changed, and after the move UpdateButton and the list wait for the next find.
+        If UpdateNewLocationComboBox.Text = "" Then
+            MsgBox("Location is Required", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         EnableOldLocation()
         DisableNewLocation()
         UpdateLocation()
@@ -658,6 +684,8 @@ Public Class Form1
         UpdatePlantTextBox.Text = ""
         UpdateLocationTextBox.Text = ""
         UpdateNewLocationComboBox.Items.Clear()
+        UpdateButton.Enabled = False
+        UpdateNewLocationComboBox.Enabled = False
         UpdateFindDeliveryTextBox.Focus()
 
         DeliveriesOnRack()
@@ -686,8 +714,8 @@ Public Class Form1
             Cursor.Current = Cursors.WaitCursor
             ' AllowUserToAddRows is False on all three grids, so RowCount holds only data rows and
             ' RowCount - 1 is the last index. An empty grid gives -1, and only the header row is
-            ' written. More than 32,768 rows overflows the Int16, and the empty Catch ends the
-            ' export.
+            ' written. More than 32,768 rows overflows the Int16, and the Catch ends the export
+            ' with the error shown.
             rowcount = DataGridView1.RowCount - 1
             col = DataGridView1.Columns.Count - 1
             With xlWorksheet
@@ -730,7 +758,7 @@ Public Class Form1
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-
+            MsgBox("Error: " & ex.Message)
 
         End Try
     End Sub
@@ -791,7 +819,7 @@ Public Class Form1
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-
+            MsgBox("Error: " & ex.Message)
 
         End Try
     End Sub
@@ -852,7 +880,7 @@ Public Class Form1
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-
+            MsgBox("Error: " & ex.Message)
 
         End Try
     End Sub

@@ -55,8 +55,13 @@ Public Class CatalogJobsTests
             Sub()
                 Using program As New FormDriver
                     Dim pick = program.Find(Of Button)("PickButton")
+                    program.Type("FindPickDeliveryTextBox", "D100")
+                    program.Click("FindPickButton")
                     program.Type("FindPickDeliveryTextBox", "D999")
                     program.Click("FindPickButton")
+                    Assert.Equal({"Delivery Not Found"}, program.Messages)
+                    Assert.Equal("", program.Text("PickDeliveryTextBox") & program.Text("PickPlantTextBox") & program.Text("PickLocationTextBox"))
+                    Assert.False(pick.Enabled)
                     program.Type("FindPickDeliveryTextBox", "D200")
                     program.Click("FindPickButton")
                     Assert.Equal({"Delivery Not Found", "Delivery was Already Picked"}, program.Messages)
@@ -97,26 +102,35 @@ Public Class CatalogJobsTests
                     Assert.Equal("NO", Catalog.Scalar("SELECT Available FROM TBL_Locations WHERE Location = @p0", "B-02"))
                     Assert.Equal("B-02", Catalog.Scalar("SELECT Location FROM TBL_Records WHERE Delivery = @p0", "D100"))
                     Assert.Contains(StoreDate & "|D100|FW61|B-02", program.Rows("DataGridView1"))
+                    Assert.False(program.Find(Of Button)("UpdateButton").Enabled)
+                    Assert.False(program.Find(Of ComboBox)("UpdateNewLocationComboBox").Enabled)
                 End Using
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub MoveRefusesUnknownAndPickedDeliveries()
+    Public Sub MoveRefusesNoNewLocationAndUnknownAndPickedDeliveries()
         Catalog.Reset()
+        Catalog.Store("D100", "FW61", "A-01")
         Catalog.Store("D200", "FV56", "A-02", "12/02/2026 09:30:00 AM")
         UiThread.Run(
             Sub()
                 Using program As New FormDriver
+                    program.Type("UpdateFindDeliveryTextBox", "D100")
+                    program.Click("UpdateFindDeliveryButton")
+                    program.Click("UpdateButton")
                     program.Type("UpdateFindDeliveryTextBox", "D999")
                     program.Click("UpdateFindDeliveryButton")
+                    Assert.Equal("", program.Text("UpdateDeliveryTextBox") & program.Text("UpdateLocationTextBox"))
                     program.Type("UpdateFindDeliveryTextBox", "D200")
                     program.Click("UpdateFindDeliveryButton")
 
-                    Assert.Equal({"Delivery Not Found", "Delivery Already Picked"}, program.Messages)
+                    Assert.Equal({"Location is Required", "Delivery Not Found", "Delivery Already Picked"}, program.Messages)
                     Assert.Equal("", program.Text("UpdateDeliveryTextBox") & program.Text("UpdateLocationTextBox"))
                     Assert.False(program.Find(Of Button)("UpdateButton").Enabled)
                     Assert.False(program.Find(Of ComboBox)("UpdateNewLocationComboBox").Enabled)
+                    Assert.Equal("A-01", Catalog.Scalar("SELECT Location FROM TBL_Records WHERE Delivery = @p0", "D100"))
+                    Assert.Equal("NO", Catalog.Scalar("SELECT Available FROM TBL_Locations WHERE Location = @p0", "A-01"))
                 End Using
             End Sub)
     End Sub
@@ -141,6 +155,22 @@ Public Class CatalogJobsTests
 
                     program.Click("DisplayAllButton")
                     Assert.Equal(2, program.Rows("DataGridView3").Length)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateListGivesBackTheConnectionItOpens()
+        Catalog.Reset()
+        UiThread.Run(
+            Sub()
+                Using program As New FormDriver
+                    Dim open = Catalog.OpenConnections()
+                    For Each button In {"UpdateDeliveriesRackButton", "UpdateDeliveriesPickedButton", "DisplayAllButton"}
+                        program.Click(button)
+                        program.Click(button)
+                    Next
+                    Assert.InRange(Catalog.OpenConnections(), 0, open)
                 End Using
             End Sub)
     End Sub

@@ -80,6 +80,15 @@ Public Module Catalog
     Public Sub Execute(sql As String, ParamArray values() As Object)
         Scalar(sql, values)
     End Sub
+
+    ''' <summary>
+    ''' The connections open to port 1433 (hex 0599) on this machine, pooled ones among them: the
+    ''' lines of /proc/net/tcp whose remote end is that port and whose state is established (01).
+    ''' </summary>
+    Public Function OpenConnections() As Integer
+        Return File.ReadAllLines("/proc/net/tcp").Skip(1).Select(Function(line) line.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)).
+            Count(Function(fields) fields(2).EndsWith(":0599") AndAlso fields(3) = "01")
+    End Function
 End Module
 
 ''' <summary>

@@ -57,9 +57,13 @@ Public Class PrintJobsTests
         UiThread.Run(
             Sub()
                 Using program As New FormDriver
+                    program.Type("ReprintFindDeliveryTextBox", "D200")
+                    program.Click("ReprintFindDeliveryButton")
                     program.Type("ReprintFindDeliveryTextBox", "D999")
                     program.Click("ReprintFindDeliveryButton")
                     Assert.Equal({"Delivery Not Found"}, program.Messages)
+                    Assert.Equal("", program.Text("ReprintDeliveryTextBox") & program.Text("ReprintPlantTextBox"))
+                    Assert.False(program.Find(Of Button)("ReprintButton").Enabled)
 
                     program.Type("ReprintFindDeliveryTextBox", "D200")
                     program.PressEnter("ReprintFindDeliveryTextBox")

@@ -183,7 +183,7 @@ Public Class Form1
         AllDeliveries()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles FindPickButton.Click
+    Private Sub FindPickButton_Click(sender As Object, e As EventArgs) Handles FindPickButton.Click
         Cursor.Current = Cursors.WaitCursor
         Dim FindPickCMD As SqlCommand
 
@@ -426,7 +426,7 @@ Public Class Form1
         AllDeliveries()
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles ReprintFindDeliveryButton.Click
+    Private Sub ReprintFindDeliveryButton_Click(sender As Object, e As EventArgs) Handles ReprintFindDeliveryButton.Click
         Cursor.Current = Cursors.WaitCursor
         Dim FindPickCMD As SqlCommand
 

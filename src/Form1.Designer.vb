@@ -79,15 +79,15 @@ Partial Class Form1
         Me.PickDeliveryTextBox = New System.Windows.Forms.TextBox()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.PreviewButton = New System.Windows.Forms.Button()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.ExportPickedButton = New System.Windows.Forms.Button()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.DataGridView3 = New System.Windows.Forms.DataGridView()
-        Me.Button5 = New System.Windows.Forms.Button()
+        Me.ExportAllButton = New System.Windows.Forms.Button()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.FromDateTimePicker = New System.Windows.Forms.DateTimePicker()
@@ -585,17 +585,17 @@ Partial Class Form1
         Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
         Me.PrintPreviewDialog1.Visible = False
         '
-        'Button1
+        'PreviewButton
         '
-        Me.Button1.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(101, 322)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(83, 27)
-        Me.Button1.TabIndex = 62
-        Me.Button1.Text = "Preview"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.PreviewButton.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.PreviewButton.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PreviewButton.Location = New System.Drawing.Point(101, 322)
+        Me.PreviewButton.Name = "PreviewButton"
+        Me.PreviewButton.Size = New System.Drawing.Size(83, 27)
+        Me.PreviewButton.TabIndex = 62
+        Me.PreviewButton.Text = "Preview"
+        Me.PreviewButton.UseVisualStyleBackColor = True
+        Me.PreviewButton.Visible = False
         '
         'DataGridView1
         '
@@ -717,19 +717,19 @@ Partial Class Form1
         Me.DataGridView2.Size = New System.Drawing.Size(414, 134)
         Me.DataGridView2.TabIndex = 63
         '
-        'Button2
+        'ExportPickedButton
         '
-        Me.Button2.Anchor = System.Windows.Forms.AnchorStyles.Bottom
-        Me.Button2.BackColor = System.Drawing.Color.DarkGreen
-        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Button2.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.ForeColor = System.Drawing.Color.White
-        Me.Button2.Location = New System.Drawing.Point(686, 601)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(107, 27)
-        Me.Button2.TabIndex = 65
-        Me.Button2.Text = "Export Data"
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.ExportPickedButton.Anchor = System.Windows.Forms.AnchorStyles.Bottom
+        Me.ExportPickedButton.BackColor = System.Drawing.Color.DarkGreen
+        Me.ExportPickedButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.ExportPickedButton.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ExportPickedButton.ForeColor = System.Drawing.Color.White
+        Me.ExportPickedButton.Location = New System.Drawing.Point(686, 601)
+        Me.ExportPickedButton.Name = "ExportPickedButton"
+        Me.ExportPickedButton.Size = New System.Drawing.Size(107, 27)
+        Me.ExportPickedButton.TabIndex = 65
+        Me.ExportPickedButton.Text = "Export Data"
+        Me.ExportPickedButton.UseVisualStyleBackColor = False
         '
         'Label16
         '
@@ -791,19 +791,19 @@ Partial Class Form1
         Me.DataGridView3.Size = New System.Drawing.Size(461, 134)
         Me.DataGridView3.TabIndex = 66
         '
-        'Button5
+        'ExportAllButton
         '
-        Me.Button5.Anchor = System.Windows.Forms.AnchorStyles.Bottom
-        Me.Button5.BackColor = System.Drawing.Color.DarkGreen
-        Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Button5.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button5.ForeColor = System.Drawing.Color.White
-        Me.Button5.Location = New System.Drawing.Point(1174, 601)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(107, 27)
-        Me.Button5.TabIndex = 68
-        Me.Button5.Text = "Export Data"
-        Me.Button5.UseVisualStyleBackColor = False
+        Me.ExportAllButton.Anchor = System.Windows.Forms.AnchorStyles.Bottom
+        Me.ExportAllButton.BackColor = System.Drawing.Color.DarkGreen
+        Me.ExportAllButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.ExportAllButton.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ExportAllButton.ForeColor = System.Drawing.Color.White
+        Me.ExportAllButton.Location = New System.Drawing.Point(1174, 601)
+        Me.ExportAllButton.Name = "ExportAllButton"
+        Me.ExportAllButton.Size = New System.Drawing.Size(107, 27)
+        Me.ExportAllButton.TabIndex = 68
+        Me.ExportAllButton.Text = "Export Data"
+        Me.ExportAllButton.UseVisualStyleBackColor = False
         '
         'Label17
         '
@@ -1166,13 +1166,13 @@ Partial Class Form1
         Me.Controls.Add(Me.FromDateTimePicker)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Label17)
-        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.ExportAllButton)
         Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.DataGridView3)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.ExportPickedButton)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.DataGridView2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.PreviewButton)
         Me.Controls.Add(Me.PickDeliveryTextBox)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.PickLocationTextBox)
@@ -1267,15 +1267,15 @@ Partial Class Form1
     Friend WithEvents PickDeliveryTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents PreviewButton As System.Windows.Forms.Button
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents ExportPickedButton As System.Windows.Forms.Button
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
-    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents ExportAllButton As System.Windows.Forms.Button
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents FromDateTimePicker As System.Windows.Forms.DateTimePicker

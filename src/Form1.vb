@@ -367,7 +367,7 @@ Public Class Form1
     ''' <summary>
     ''' This previews PrintDocument1 with the current Assign fields.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub PreviewButton_Click(sender As Object, e As EventArgs) Handles PreviewButton.Click
         PrintPreviewDialog1.Show()
     End Sub
 
@@ -766,7 +766,7 @@ Public Class Form1
     ''' <summary>
     ''' Same steps as ExportButton_Click, using DataGridView2 and the picked list.
     ''' </summary>
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub ExportPickedButton_Click(sender As Object, e As EventArgs) Handles ExportPickedButton.Click
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application
         Dim xlworkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -827,7 +827,7 @@ Public Class Form1
     ''' <summary>
     ''' Same steps as ExportButton_Click, using DataGridView3 and the full list.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub ExportAllButton_Click(sender As Object, e As EventArgs) Handles ExportAllButton.Click
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application
         Dim xlworkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet

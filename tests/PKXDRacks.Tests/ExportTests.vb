@@ -16,7 +16,7 @@ Public Class ExportTests
             Sub()
                 Using program As New FormDriver
                     program.Click("ExportButton")
-                    program.Click("Button2")
+                    program.Click("ExportPickedButton")
                 End Using
             End Sub)
 

@@ -13,25 +13,19 @@ Public Class Form1
         LocationComboBox.Items.Clear()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim LocationCMD As SqlCommand
-
         Dim LocationConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
 
-        Dim cmd As SqlCommand, adpt As SqlDataAdapter, reader As SqlDataReader
+        Dim cmd As SqlCommand, reader As SqlDataReader
 
         cmd = New SqlCommand(SqlString, LocationConnection)
 
-        adpt = New SqlDataAdapter
-
         SqlString = "SELECT Location from TBL_Locations WHERE Available = 'YES'"
-        LocationCMD = New SqlCommand(SqlString, LocationConnection)
 
         cmd.CommandText = SqlString
         cmd.Connection = LocationConnection
-        adpt.SelectCommand = cmd
 
         LocationConnection.Open()
 
@@ -185,26 +179,21 @@ Public Class Form1
 
     Private Sub FindPickButton_Click(sender As Object, e As EventArgs) Handles FindPickButton.Click
         Cursor.Current = Cursors.WaitCursor
-        Dim FindPickCMD As SqlCommand
 
         Dim FindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
 
-        Dim cmd As SqlCommand, adpt As SqlDataAdapter, reader As SqlDataReader
+        Dim cmd As SqlCommand, reader As SqlDataReader
 
         cmd = New SqlCommand(SqlString, FindPickConnection)
 
-        adpt = New SqlDataAdapter
-
         SqlString = "SELECT * from TBL_Records WHERE Delivery = @Delivery"
-        FindPickCMD = New SqlCommand(SqlString, FindPickConnection)
 
         cmd.CommandText = SqlString
         cmd.Parameters.AddWithValue("@Delivery", FindPickDeliveryTextBox.Text)
         cmd.Connection = FindPickConnection
-        adpt.SelectCommand = cmd
 
         FindPickConnection.Open()
 
@@ -428,27 +417,22 @@ Public Class Form1
 
     Private Sub ReprintFindDeliveryButton_Click(sender As Object, e As EventArgs) Handles ReprintFindDeliveryButton.Click
         Cursor.Current = Cursors.WaitCursor
-        Dim FindPickCMD As SqlCommand
 
         Dim FindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
 
-        Dim cmd As SqlCommand, adpt As SqlDataAdapter, reader As SqlDataReader
+        Dim cmd As SqlCommand, reader As SqlDataReader
 
         cmd = New SqlCommand(SqlString, FindPickConnection)
 
-        adpt = New SqlDataAdapter
-
         ' This search reads no PickDate, so picked deliveries can be reprinted too.
         SqlString = "SELECT * from TBL_Records WHERE Delivery = @Delivery"
-        FindPickCMD = New SqlCommand(SqlString, FindPickConnection)
 
         cmd.CommandText = SqlString
         cmd.Parameters.AddWithValue("@Delivery", ReprintFindDeliveryTextBox.Text)
         cmd.Connection = FindPickConnection
-        adpt.SelectCommand = cmd
 
         FindPickConnection.Open()
 
@@ -519,26 +503,21 @@ Public Class Form1
 
     Private Sub UpdateFindDeliveryButton_Click(sender As Object, e As EventArgs) Handles UpdateFindDeliveryButton.Click
         Cursor.Current = Cursors.WaitCursor
-        Dim UpdateFindPickCMD As SqlCommand
 
         Dim UpdateFindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim UpdateSqlString As String = String.Empty
 
 
-        Dim UpdCmd As SqlCommand, UpdAdpt As SqlDataAdapter, reader As SqlDataReader
+        Dim UpdCmd As SqlCommand, reader As SqlDataReader
 
         UpdCmd = New SqlCommand(UpdateSqlString, UpdateFindPickConnection)
 
-        UpdAdpt = New SqlDataAdapter
-
         UpdateSqlString = "SELECT * from TBL_Records WHERE Delivery = @Delivery"
-        UpdateFindPickCMD = New SqlCommand(UpdateSqlString, UpdateFindPickConnection)
 
         UpdCmd.CommandText = UpdateSqlString
         UpdCmd.Parameters.AddWithValue("@Delivery", UpdateFindDeliveryTextBox.Text)
         UpdCmd.Connection = UpdateFindPickConnection
-        UpdAdpt.SelectCommand = UpdCmd
 
         UpdateFindPickConnection.Open()
 
@@ -636,25 +615,19 @@ Public Class Form1
         UpdateNewLocationComboBox.Items.Clear()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim LocationCMD As SqlCommand
-
         Dim LocationConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
 
-        Dim cmd As SqlCommand, adpt As SqlDataAdapter, reader As SqlDataReader
+        Dim cmd As SqlCommand, reader As SqlDataReader
 
         cmd = New SqlCommand(SqlString, LocationConnection)
 
-        adpt = New SqlDataAdapter
-
         SqlString = "SELECT Location from TBL_Locations WHERE Available = 'YES'"
-        LocationCMD = New SqlCommand(SqlString, LocationConnection)
 
         cmd.CommandText = SqlString
         cmd.Connection = LocationConnection
-        adpt.SelectCommand = cmd
 
         LocationConnection.Open()
 

@@ -418,23 +418,23 @@ Public Class Form1
     Private Sub ReprintFindDeliveryButton_Click(sender As Object, e As EventArgs) Handles ReprintFindDeliveryButton.Click
         Cursor.Current = Cursors.WaitCursor
 
-        Dim FindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
+        Dim ReprintFindConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim SqlString As String = String.Empty
 
 
         Dim cmd As SqlCommand, reader As SqlDataReader
 
-        cmd = New SqlCommand(SqlString, FindPickConnection)
+        cmd = New SqlCommand(SqlString, ReprintFindConnection)
 
         ' This search reads no PickDate, so picked deliveries can be reprinted too.
         SqlString = "SELECT * from TBL_Records WHERE Delivery = @Delivery"
 
         cmd.CommandText = SqlString
         cmd.Parameters.AddWithValue("@Delivery", ReprintFindDeliveryTextBox.Text)
-        cmd.Connection = FindPickConnection
+        cmd.Connection = ReprintFindConnection
 
-        FindPickConnection.Open()
+        ReprintFindConnection.Open()
 
         reader = cmd.ExecuteReader
 
@@ -454,7 +454,7 @@ Public Class Form1
 
         End While
         reader.Close()
-        FindPickConnection.Close()
+        ReprintFindConnection.Close()
         Cursor.Current = Cursors.Default
 
         If ReprintDeliveryTextBox.Text = "" Then
@@ -504,22 +504,22 @@ Public Class Form1
     Private Sub UpdateFindDeliveryButton_Click(sender As Object, e As EventArgs) Handles UpdateFindDeliveryButton.Click
         Cursor.Current = Cursors.WaitCursor
 
-        Dim UpdateFindPickConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
+        Dim UpdateFindConnection As New SqlConnection("Data Source=" & My.Settings.DataSource & ";Initial Catalog=PKXDRacks;User Id=sa")
 
         Dim UpdateSqlString As String = String.Empty
 
 
         Dim UpdCmd As SqlCommand, reader As SqlDataReader
 
-        UpdCmd = New SqlCommand(UpdateSqlString, UpdateFindPickConnection)
+        UpdCmd = New SqlCommand(UpdateSqlString, UpdateFindConnection)
 
         UpdateSqlString = "SELECT * from TBL_Records WHERE Delivery = @Delivery"
 
         UpdCmd.CommandText = UpdateSqlString
         UpdCmd.Parameters.AddWithValue("@Delivery", UpdateFindDeliveryTextBox.Text)
-        UpdCmd.Connection = UpdateFindPickConnection
+        UpdCmd.Connection = UpdateFindConnection
 
-        UpdateFindPickConnection.Open()
+        UpdateFindConnection.Open()
 
         reader = UpdCmd.ExecuteReader
 
@@ -546,7 +546,7 @@ Public Class Form1
 
         End While
         reader.Close()
-        UpdateFindPickConnection.Close()
+        UpdateFindConnection.Close()
         Cursor.Current = Cursors.Default
 
         If UpdateDeliveryTextBox.Text = "" Then

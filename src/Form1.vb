@@ -670,7 +670,6 @@ Public Class Form1
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application
         Dim xlworkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
-        Dim Excel1 As Microsoft.Office.Interop.Excel.Range
         xlworkbook = xlapp.Workbooks.Add()
         ' This assumes the new workbook contains a sheet named Sheet1. The sheet is renamed after
         ' the list it holds.
@@ -718,10 +717,9 @@ Public Class Form1
             xlWorksheet.Columns.AutoFit()
 
             'Set Header Font and Bold
-            Excel1 = xlWorksheet.Range("A1:N1")
             ' Bolding covers A:N, fourteen columns, more than any of the three queries returns.
             ' Centering stops at row 10000, so later rows keep the default alignment.
-            Excel1.Font.Bold = True
+            xlWorksheet.Range("A1:N1").Font.Bold = True
 
             'Center all cells
             xlWorksheet.Range("A1:N10000").HorizontalAlignment = Microsoft.Office.Interop.Excel.XlHAlign.xlHAlignCenter
@@ -743,7 +741,6 @@ Public Class Form1
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application
         Dim xlworkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
-        Dim Excel1 As Microsoft.Office.Interop.Excel.Range
         xlworkbook = xlapp.Workbooks.Add()
         xlWorksheet = xlworkbook.Sheets("sheet1")
         xlWorksheet.Name = "Deliveries Picked Up"
@@ -781,8 +778,7 @@ Public Class Form1
             xlWorksheet.Columns.AutoFit()
 
             'Set Header Font and Bold
-            Excel1 = xlWorksheet.Range("A1:N1")
-            Excel1.Font.Bold = True
+            xlWorksheet.Range("A1:N1").Font.Bold = True
 
             'Center all cells
             xlWorksheet.Range("A1:N10000").HorizontalAlignment = Microsoft.Office.Interop.Excel.XlHAlign.xlHAlignCenter
@@ -804,7 +800,6 @@ Public Class Form1
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application
         Dim xlworkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
-        Dim Excel1 As Microsoft.Office.Interop.Excel.Range
         xlworkbook = xlapp.Workbooks.Add()
         xlWorksheet = xlworkbook.Sheets("sheet1")
         xlWorksheet.Name = "All Deliveries"
@@ -842,8 +837,7 @@ Public Class Form1
             xlWorksheet.Columns.AutoFit()
 
             'Set Header Font and Bold
-            Excel1 = xlWorksheet.Range("A1:N1")
-            Excel1.Font.Bold = True
+            xlWorksheet.Range("A1:N1").Font.Bold = True
 
             'Center all cells
             xlWorksheet.Range("A1:N10000").HorizontalAlignment = Microsoft.Office.Interop.Excel.XlHAlign.xlHAlignCenter

@@ -37,7 +37,7 @@ Friend Class TdsSession
     Private Const PreLogin As Byte = &H12, Login7 As Byte = &H10, SqlBatch As Byte = &H1, Rpc As Byte = &H3
     Private Const Done As Byte = &HFD, DoneProc As Byte = &HFE, DoneInProc As Byte = &HFF
     Private Const DoneMore As UShort = &H1, DoneError As UShort = &H2, DoneCount As UShort = &H10
-    Private Const NVarChar As Byte = &HE7, DateTimeN As Byte = &H6F
+    Friend Const NVarChar As Byte = &HE7, DateTimeN As Byte = &H6F
     ' Latin1_General_CI_AS, as the client needs a collation to send parameters.
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
@@ -286,7 +286,7 @@ Friend Class TdsReader
     Public Function NVarCharValue() As String
         Dim type = [Byte]()
         Dim maxLength = [UShort]()
-        If type <> &HE7 OrElse maxLength = &HFFFF Then Throw New NotSupportedException("The SQL Server stand-in takes only nvarchar parameters up to 4000 characters.")
+        If type <> TdsSession.NVarChar OrElse maxLength = &HFFFF Then Throw New NotSupportedException("The SQL Server stand-in takes only nvarchar parameters up to 4000 characters.")
         Skip(5)
         Dim length = [UShort]()
         If length = &HFFFF Then Return Nothing
